@@ -1,0 +1,30 @@
+Namespace IMAPI2
+<Global.System.Runtime.InteropServices.TypeIdentifierAttribute("2735412f-7f64-5b0f-8f00-5d77afbe261e", "IMAPI2.IMAPI_FORMAT2_DATA_MEDIA_STATE")>  _
+Public Enum IMAPI_FORMAT2_DATA_MEDIA_STATE
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_UNKNOWN = 0 '0x0  
+    ''' <summary>
+    ''' Informational bits 0x1 to 0x8, for example BLANK Or APPENDABLE = 6; And the state with this
+    ''' mask.
+    ''' </summary>
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_INFORMATIONAL_MASK = 15 '0xf  
+    ''' <summary>
+    ''' Covers DAMAGED through UNSUPPORTED_MEDIA (0x400 to 0x8000); any of these bits set after And
+    ''' means the media is unusable.
+    ''' </summary>
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_UNSUPPORTED_MASK = 64512 '0xfc00  
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_OVERWRITE_ONLY = 1 '0x1  
+    ''' <summary>
+    ''' Shares value 1 with OVERWRITE_ONLY, so the two cannot be told apart.
+    ''' </summary>
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_RANDOMLY_WRITABLE = 1 '0x1  
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_BLANK = 2 '0x2  
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_APPENDABLE = 4 '0x4  
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_FINAL_SESSION = 8 '0x8  
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_DAMAGED = 1024 '0x400  
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_ERASE_REQUIRED = 2048 '0x800  
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_NON_EMPTY_SESSION = 4096 '0x1000  
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_WRITE_PROTECTED = 8192 '0x2000  
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_FINALIZED = 16384 '0x4000  
+    IMAPI_FORMAT2_DATA_MEDIA_STATE_UNSUPPORTED_MEDIA = 32768 '0x8000  
+End Enum
+End Namespace
