@@ -49,6 +49,10 @@ Public Class Desk
         Return list.Items.Cast(Of Object)().Select(Function(item) list.GetItemText(item)).OrderBy(Function(text) text).ToArray()
     End Function
 
+    Public Shared Sub DoubleClick(list As ListBox)
+        GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, {New MouseEventArgs(MouseButtons.Left, 2, 10, 5, 0)})
+    End Sub
+
     Public Shared Function OpenForm(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function

@@ -10,7 +10,7 @@ Public Class SnapShot
         ' px here gives Height 639.
         Dim topHeight As Integer = Me.Height - Me.ClientSize.Height
         Try
-            PictureBox1.Image = Image.FromFile(filename)
+            PictureBox1.Image = Image.FromStream(IO.File.OpenRead(filename))
             Me.Width = PictureBox1.Image.Width
             Me.Height = PictureBox1.Image.Height + topHeight
         Catch ex As Exception
