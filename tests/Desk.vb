@@ -16,6 +16,7 @@ Public Class Desk
     Public ReadOnly Shown As New List(Of String)
     Public Property Press As Integer = 1
     Public Property FolderToChoose As String
+    Private disc As String
     Private ReadOnly answered As New HashSet(Of Form)
     Private WithEvents Clock As New Timer With {.Interval = 50}
 
@@ -36,6 +37,17 @@ Public Class Desk
         Next
         Clock.Start()
     End Sub
+
+    ' An empty folder is a blank disc in the IMAPI2 stand-in's drive; one that holds files, a used one.
+    Public Function NewDisc(ParamArray files As String()) As String
+        disc = Path.Combine(Path.GetTempPath(), "disc-" & Guid.NewGuid().ToString())
+        Directory.CreateDirectory(disc)
+        For Each name As String In files
+            File.WriteAllText(Path.Combine(disc, name), "old")
+        Next
+        Environment.SetEnvironmentVariable("IMAPI2_DISC", disc)
+        Return disc
+    End Function
 
     ' The main window, made and shown as My.Application makes and shows it.
     Public Function OpenViewer() As Viewer.Viewer
@@ -106,5 +118,7 @@ Public Class Desk
         Application.DoEvents()
         Directory.Delete(Snapshots, True)
         Directory.Delete(Videos, True)
+        If disc IsNot Nothing Then Directory.Delete(disc, True)
+        Environment.SetEnvironmentVariable("IMAPI2_DISC", Nothing)
     End Sub
 End Class

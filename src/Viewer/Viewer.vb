@@ -231,6 +231,7 @@ Public Class Viewer
 
         If burnState = 0 Then
             MsgBox("Select files to burn", MsgBoxStyle.Information, "Viewer")
+            RmDir(path)
             Exit Sub
         End If
 

@@ -58,16 +58,16 @@ Public Class myIMAPI2
         ' two objects is a MS-required redundancy for enumeration.
 
         Dim g As System.Guid = New Guid("2735412E-7F64-5B0F-8F00-5D77AFBE261E")
-        oMaster = Activator.CreateInstance(Type.GetTypeFromCLSID(g))
+        oMaster = New MsftDiscMaster2()
 
         g = New Guid("2735412E-7F64-5B0F-8F00-5D77AFBE261E")
-        oMaster = Activator.CreateInstance(Type.GetTypeFromCLSID(g))
+        oMaster = New MsftDiscMaster2()
         g = New Guid("2735412D-7F64-5B0F-8F00-5D77AFBE261E")
-        oRecorder = Activator.CreateInstance(Type.GetTypeFromCLSID(g))
+        oRecorder = New MsftDiscRecorder2()
         g = New Guid("2735412A-7F64-5B0F-8F00-5D77AFBE261E")
-        oBurn = Activator.CreateInstance(Type.GetTypeFromCLSID(g))
+        oBurn = New MsftDiscFormat2Data()
         g = New Guid("2C941FC5-975B-59BE-A960-9A2A262853A5")
-        oFileSystemImage = Activator.CreateInstance(Type.GetTypeFromCLSID(g))
+        oFileSystemImage = New MsftFileSystemImage()
 
 
         Dim driveState As _DriveState
@@ -100,7 +100,7 @@ Public Class myIMAPI2
                 Return _DriveState.NOT_READY
             Else
                 Dim newmsg As New MsgBoxEX
-                newmsg.ShowMsgOK(Me, ex.Message, 1, "Disc Burner Initialization")
+                newmsg.ShowMsgOK(Viewer, ex.Message, 1, "Disc Burner Initialization")
                 Return _DriveState.OTHER_ERROR
             End If
         End Try
@@ -122,7 +122,7 @@ Public Class myIMAPI2
                 Return _DriveState.NOT_READY
             Else
                 Dim newmsg As New MsgBoxEX
-                newmsg.ShowMsgOK(Me, ex.Message, 1, "Disc Burner File System")
+                newmsg.ShowMsgOK(Viewer, ex.Message, 1, "Disc Burner File System")
                 Return _DriveState.OTHER_ERROR
             End If
         End Try
@@ -136,7 +136,7 @@ Public Class myIMAPI2
                 Return _DriveState.NOT_READY
             Else
                 Dim newmsg As New MsgBoxEX
-                newmsg.ShowMsgOK(Me, ex.Message, 1, "Disc Burner Write")
+                newmsg.ShowMsgOK(Viewer, ex.Message, 1, "Disc Burner Write")
                 Return _DriveState.OTHER_ERROR
             End If
         End Try
