@@ -18,14 +18,12 @@ Public Class BurnTests
             Dim disc As String = desk.NewDisc()
             Dim main As Viewer.Viewer = desk.OpenViewer()
             Dim folders As String() = ProgramFolders()
-            main.SnapList.SelectedIndex = 0
-            main.SnapList.SetItemChecked(1, True)
-            main.VideoList.SetItemChecked(0, True)
+            main.chkSelectAllJPG.Checked = True
+            main.VideoList.SetItemChecked(main.VideoList.FindString("Hall"), True)
 
             main.btnBurn.PerformClick()
 
-            Dim burnt As String() = {CType(main.SnapList.Items(1), Viewer.Viewer.ListItem).Filename, CType(main.VideoList.Items(0), Viewer.Viewer.ListItem).Filename}
-            Assert.Equal(burnt.OrderBy(Function(f) f), OnDisc(disc))
+            Assert.Equal({"261411_090000(Beach_Coast).jpg", Party, Dance}, OnDisc(disc))
             Assert.Equal("Viewer - [SUCCESSFUL]", main.Text)
             Assert.Equal({"Media Viewer: Burn Complete"}, desk.Shown)
             Assert.Equal(folders, ProgramFolders())

@@ -211,7 +211,7 @@ Public Class Viewer
         ' burn is attempted.
         If SnapList.CheckedItems.Count > 0 Then
             ' The preview image is disposed and cleared before the checked snapshots are copied.
-            dspSnapImage.Image.Dispose()
+            If dspSnapImage.Image IsNot Nothing Then dspSnapImage.Image.Dispose()
             dspSnapImage.Image = Nothing
             burnState = 1
             For iptr = 0 To SnapList.CheckedItems.Count - 1
@@ -309,6 +309,22 @@ Public Class Viewer
 
     End Sub
 
+    Private Sub chkSelectAllJPG_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSelectAllJPG.CheckedChanged
+        Dim iptr As Integer
+
+        For iptr = 0 To SnapList.Items.Count - 1
+            SnapList.SetItemChecked(iptr, chkSelectAllJPG.Checked)
+        Next
+    End Sub
+
+    Private Sub chkSelectAllAVI_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkSelectAllAVI.CheckedChanged
+        Dim iptr As Integer
+
+        For iptr = 0 To VideoList.Items.Count - 1
+            VideoList.SetItemChecked(iptr, chkSelectAllAVI.Checked)
+        Next
+    End Sub
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim lstItem As ListItem
 
@@ -397,7 +413,7 @@ Public Class Viewer
 
         Try
             If SnapList.CheckedItems.Count > 0 Then
-                dspSnapImage.Image.Dispose()
+                If dspSnapImage.Image IsNot Nothing Then dspSnapImage.Image.Dispose()
                 dspSnapImage.Image = Nothing
                 For iPtr = 0 To SnapList.CheckedItems.Count - 1
                     fname = CType(SnapList.CheckedItems.Item(iPtr), ListItem).Filename
