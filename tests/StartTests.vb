@@ -17,8 +17,10 @@ Public Class StartTests
     <Fact>
     Public Sub AFileNameWithNoValidDateShowsTheErrorAndStaysListed()
         Using desk As New Desk("261399_101530(Party_Home).jpg")
-            Dim main As Viewer.Viewer = desk.OpenViewer()
+            Dim main As Viewer.Viewer = My.Forms.Viewer
+            main.Show()
 
+            Assert.True(main.Enabled)
             Assert.Equal({"Error: Conversion from string ""13/99/26"" to type 'Date' is not valid."}, desk.Shown)
             Assert.Equal({"Home  Party"}, Desk.Listed(main.SnapList))
         End Using

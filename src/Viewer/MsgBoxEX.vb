@@ -144,16 +144,19 @@ Public Class MsgBoxEX
     End Function
 
     ''' <summary>
-    ''' The buttons only record the answer; Timer_Tick does the closing.
+    ''' The buttons record the answer and re-enable the owner before ShowMsg* returns; Timer_Tick
+    ''' does the closing.
     ''' </summary>
     Private Sub btnCANCEL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCANCEL.Click
         Selection = 2
         Unloading = True
+        caller.Enabled = True
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Selection = 1
         Unloading = True
+        caller.Enabled = True
     End Sub
 
     Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
