@@ -58,7 +58,7 @@ Public Class Desk
     End Function
 
     Public Shared Function Listed(list As ListBox) As String()
-        Return list.Items.Cast(Of Object)().Select(Function(item) list.GetItemText(item)).OrderBy(Function(text) text).ToArray()
+        Return list.Items.Cast(Of Object)().Select(Function(item) list.GetItemText(item)).ToArray()
     End Function
 
     Public Shared Sub DoubleClick(list As ListBox)

@@ -53,6 +53,10 @@ Public Class Viewer
                 Return _location
             End Get
         End Property
+        ' A sorted ListBox may order its items by ToString, so it gives the shown text.
+        Public Overrides Function ToString() As String
+            Return DisplayLoc_Date_Cap
+        End Function
         Private _fname As String
         Private _caption As String
         Private _date As String
