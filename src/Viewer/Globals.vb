@@ -49,7 +49,7 @@ Module Globals
         Dim secondPos As Integer = InStr(firstPos, filename, "_")
         If secondPos = 0 Then Return ""
         Dim endPos As Integer = InStr(secondPos, filename, ")")
-        If endPos = 0 Then endPos = filename.Length
+        If endPos = 0 Then endPos = filename.Length + 1
         Return Mid(filename, secondPos + 1, endPos - secondPos - 1)
     End Function
     ''' <summary>
@@ -60,7 +60,7 @@ Module Globals
         Dim firstPos As Integer = InStr(1, filename, "(")
         If firstPos = 0 Then Return ""
         Dim secondPos As Integer = InStr(firstPos, filename, "_")
-        If secondPos = 0 Then secondPos = filename.Length
+        If secondPos = 0 Then secondPos = filename.Length + 1
         CaptionFromSnapShot = Mid(filename, firstPos + 1, secondPos - firstPos - 1)
         If CaptionFromSnapShot.Length = 0 Then CaptionFromSnapShot = filename
     End Function
