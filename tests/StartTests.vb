@@ -15,13 +15,24 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub DatesAreReadDayFirstAndShownInTheCultureOfAMonthFirstMachine()
+        Using desk As New Desk("261503_101530(Party_Home).jpg")
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            Dim main As Viewer.Viewer = desk.OpenViewer()
+
+            Assert.Empty(desk.Shown)
+            Assert.Equal({"Home 3/15/2026 Party"}, Desk.Listed(main.SnapList))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AFileNameWithNoValidDateShowsTheErrorAndStaysListed()
         Using desk As New Desk("261399_101530(Party_Home).jpg")
             Dim main As Viewer.Viewer = My.Forms.Viewer
             main.Show()
 
             Assert.True(main.Enabled)
-            Assert.Equal({"Error: Conversion from string ""13/99/26"" to type 'Date' is not valid."}, desk.Shown)
+            Assert.Equal({"Error: The DateTime represented by the string is not supported in calendar 139926."}, desk.Shown)
             Assert.Equal({"Home  Party"}, Desk.Listed(main.SnapList))
         End Using
     End Sub

@@ -65,15 +65,16 @@ Module Globals
         If CaptionFromSnapShot.Length = 0 Then CaptionFromSnapShot = filename
     End Function
     ''' <summary>
-    ''' Characters 1-2 are the year, 3-4 the day and 5-6 the month. CDate reads the day/month/year
-    ''' string under the current culture. On failure it shows a message and returns "".
+    ''' Characters 1-2 are the year, 3-4 the day and 5-6 the month, read in that order whatever the
+    ''' current culture; the date is shown in its short form. On failure it shows a message and
+    ''' returns "".
     ''' </summary>
     Public Function DateFromSnapShot(filename As String) As String
         Dim YY As String = Left(filename, 2)
         Dim DD As String = Mid(filename, 3, 2)
         Dim MM As String = Mid(filename, 5, 2)
         Try
-            Dim datestring As Date = CDate(DD + "/" + MM + "/" + YY)
+            Dim datestring As Date = Date.ParseExact(DD + MM + YY, "ddMMyy", Nothing)
             DateFromSnapShot = Format(datestring, "d")
         Catch ex As Exception
             Dim newmessage As New MsgBoxEX()
