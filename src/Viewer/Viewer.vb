@@ -152,7 +152,7 @@ Public Class Viewer
     Private Sub SnapList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SnapList.SelectedIndexChanged
 
         Dim lstItem As ListItem
-        Dim Snapsht As FileStream
+        Dim Snapsht As FileStream = Nothing
 
         If SnapList.SelectedIndex > -1 Then
             Try
@@ -164,15 +164,18 @@ Public Class Viewer
                 dspSnapTime.Text = lstItem.DisplayTime
 
                 ' Any failure to open or decode the file is ignored, and the labels already set
-                ' stay as they are.
-                dspSnapImage.Image = Image.FromStream(Snapsht)
+                ' stay as they are. The preview gets a copy, as the decoded image needs its
+                ' stream, which is closed below.
+                Using picture As Image = Image.FromStream(Snapsht)
+                    dspSnapImage.Image = New Bitmap(picture)
+                End Using
                 dspSnapSize.Text = dspSnapImage.Image.Width.ToString & " x " & dspSnapImage.Image.Height.ToString
 
                 dspLocation.Text = lstItem.Location
 
                 Snapsht.Close()
             Catch ex As Exception
-
+                If Snapsht IsNot Nothing Then Snapsht.Close()
             End Try
 
         End If
