@@ -27,7 +27,7 @@ Public Class myIMAPI2
     Private Const IMAPI_PROFILE_TYPE_DVD_PLUS_R As Integer = &H1B
     Private Const FsiFileSystemISO9660 As Integer = 1 'Same as IMAPI2FS.FsiFileSystemISO9660
     Private Const fsiFileSystemJoliet As Integer = 2
-    Private Const FsiFileSystemUDF As Integer = 3
+    Private Const FsiFileSystemUDF As Integer = 4
 
     Public Enum _DriveState
         NOT_READY = 0
@@ -43,7 +43,7 @@ Public Class myIMAPI2
     Public Function BurnDisc( _
                     Optional ByVal strPath As String = "C:\BurnTemp", _
                     Optional ByVal intIndex As Integer = 0, _
-                    Optional ByVal IncFolder As Boolean = 0 _
+                    Optional ByVal IncFolder As Boolean = False _
                     ) As _DriveState
 
         Dim oMaster As MsftDiscMaster2
@@ -57,20 +57,13 @@ Public Class myIMAPI2
         'Drivers must support the IDiscMaster enumerator interface, creating
         ' two objects is a MS-required redundancy for enumeration.
 
-        Dim g As System.Guid = New Guid("2735412E-7F64-5B0F-8F00-5D77AFBE261E")
         oMaster = New MsftDiscMaster2()
 
-        g = New Guid("2735412E-7F64-5B0F-8F00-5D77AFBE261E")
         oMaster = New MsftDiscMaster2()
-        g = New Guid("2735412D-7F64-5B0F-8F00-5D77AFBE261E")
         oRecorder = New MsftDiscRecorder2()
-        g = New Guid("2735412A-7F64-5B0F-8F00-5D77AFBE261E")
         oBurn = New MsftDiscFormat2Data()
-        g = New Guid("2C941FC5-975B-59BE-A960-9A2A262853A5")
         oFileSystemImage = New MsftFileSystemImage()
 
-
-        Dim driveState As _DriveState
 
         Try
             'DO NOT CHANGE THIS LINE UNLESS YOU MAKE WIDE STRINGS
@@ -109,7 +102,7 @@ Public Class myIMAPI2
             ' ChooseImageDefaults sets the file systems from the media, so it must run before
             ' FileSystemsToCreate, or it would override the UDF choice.
             oFileSystemImage.ChooseImageDefaults(oRecorder)
-            oFileSystemImage.FileSystemsToCreate = IMAPI2FS.FsiFileSystems.FsiFileSystemUDF 'same as 3
+            oFileSystemImage.FileSystemsToCreate = IMAPI2FS.FsiFileSystems.FsiFileSystemUDF
             oRoot = oFileSystemImage.Root
             oRoot.AddTree(strPath, IncFolder)
             ' Every tree must be added before this call, because the image stream is built from
